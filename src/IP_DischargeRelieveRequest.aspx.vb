@@ -213,12 +213,12 @@ Partial Class IP_DischargeRelieveRequest
                 Dim hidFinalCredit As Double = Val(DirectCast(e.Row.FindControl("hidFinalCredit"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
                 Dim hidChRecv As Double = Val(DirectCast(e.Row.FindControl("hidChRecv"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
                 Dim hidCrRecv As Double = Val(DirectCast(e.Row.FindControl("hidCrRecv"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
-                ' With no receipt, the row is Unsettled. A receipt equal to the final credit or
-                ' the final patient pay makes it Settled, and any other receipt makes it
+                ' With no receipt, the row is Unsettled. A receipt (above 0) equal to the final
+                ' credit or the final patient pay makes it Settled, and any other receipt makes it
                 ' ParSettled. For example, patient pay 500 with 500 received is Settled, and 200
                 ' received is ParSettled.
                 If (hidCrRecv > 0 Or hidChRecv > 0) Then
-                    If hidCrRecv = hidFinalCredit Or hidChRecv = hidprikpay Then
+                    If (hidCrRecv > 0 And hidCrRecv = hidFinalCredit) Or (hidChRecv > 0 And hidChRecv = hidprikpay) Then
                         e.Row.CssClass = "Settled"
                     Else
                         e.Row.CssClass = "ParSettled"

@@ -7,6 +7,7 @@ Namespace ASP
 <System.Runtime.CompilerServices.CompilerGlobalScope()>
 Public Class ip_dischargerelieverequest_aspx
     Inherits Global.IP_DischargeRelieveRequest
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
