@@ -49,7 +49,8 @@ Friend Module TestData
         End Using
     End Function
 
+    ' The log's length in characters, where the entries of a test start.
     Public Function LogLength() As Long
-        Return If(IO.File.Exists(LogFile), New IO.FileInfo(LogFile).Length, 0)
+        Return If(IO.File.Exists(LogFile), IO.File.ReadAllText(LogFile).Length, 0)
     End Function
 End Module
