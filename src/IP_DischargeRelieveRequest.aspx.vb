@@ -84,7 +84,9 @@ Partial Class IP_DischargeRelieveRequest
                 Return
             Else
                 If Not _genFun.ConvertToDate(txtFrom.Text, dtFrom, "dd/MM/yyyy") Then
-                    dtFrom = dtFrom
+                    _genFun.RunScript(Me, "ShowError('Warning','Please select from date');", False)
+                    txtFrom.Focus()
+                    Return
                 End If
             End If
 
