@@ -102,10 +102,10 @@ Partial Class IP_DischargeRelieveRequest
             End If
 
             If txtPatientNo.Value.Trim.Length > 0 Then
-                Dim bll1 As New Cylaza.Mediware.CAS.Domain.PatientBLL
+                Dim patientBll As New Cylaza.Mediware.CAS.Domain.PatientBLL
                 ' The converted patient number replaces what was typed, so the box shows the form
                 ' used in the filter.
-                txtPatientNo.Value = bll1.PatientNumberConvert(txtPatientNo.Value.Trim())
+                txtPatientNo.Value = patientBll.PatientNumberConvert(txtPatientNo.Value.Trim())
             End If
 
             ' Every fragment starts with "And", so RelieveRequestList must append this text after
@@ -172,7 +172,7 @@ Partial Class IP_DischargeRelieveRequest
     Protected Sub btnSend_ServerClick(sender As Object, e As EventArgs) Handles btnSend.ServerClick
         Try
             Dim bll As New Cylaza.Mediware.CAS.Domain.IpDischargeBillBLL
-            Dim relieveQuDto As New List(Of Cylaza.Mediware.CAS.Core.RelieveRequestDto)
+            Dim relieveDtoList As New List(Of Cylaza.Mediware.CAS.Core.RelieveRequestDto)
             Dim checkcount As Integer
             ' The grid holds only the rows of the page on screen, so ticks are read from that page
             ' alone.
@@ -191,12 +191,12 @@ Partial Class IP_DischargeRelieveRequest
                     relieveDto.Remarks = "From Relieve Request Ip"
                     relieveDto.UserCode = Session("UserCode")
                     relieveDto.MultiHospitalCode = Session("HoCode")
-                    relieveQuDto.Add(relieveDto)
+                    relieveDtoList.Add(relieveDto)
                 End If
             Next
             ' The list is sent even when no row is ticked.
-            Dim Oresult As Boolean = bll.SendRelieveRequest(relieveQuDto)
-            If Oresult Then
+            Dim isSent As Boolean = bll.SendRelieveRequest(relieveDtoList)
+            If isSent Then
                 _genFun.RunScript(Me, "ShowError('Warning','Request send successfully');", False)
             Else
                 _genFun.RunScript(Me, "ShowError('Warning','Request send failed');", False)
@@ -211,7 +211,7 @@ Partial Class IP_DischargeRelieveRequest
             If e.Row.RowType = DataControlRowType.DataRow Then
                 ' Val gives 0 for empty or non-numeric text, so a missing amount counts as nothing
                 ' received.
-                Dim hidprikpay As Double = Val(DirectCast(e.Row.FindControl("hidFinalPtpay"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
+                Dim hidFinalPtpay As Double = Val(DirectCast(e.Row.FindControl("hidFinalPtpay"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
                 Dim hidFinalCredit As Double = Val(DirectCast(e.Row.FindControl("hidFinalCredit"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
                 Dim hidChRecv As Double = Val(DirectCast(e.Row.FindControl("hidChRecv"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
                 Dim hidCrRecv As Double = Val(DirectCast(e.Row.FindControl("hidCrRecv"), System.Web.UI.HtmlControls.HtmlInputHidden).Value)
@@ -220,7 +220,7 @@ Partial Class IP_DischargeRelieveRequest
                 ' ParSettled. For example, patient pay 500 with 500 received is Settled, and 200
                 ' received is ParSettled.
                 If (hidCrRecv > 0 Or hidChRecv > 0) Then
-                    If (hidCrRecv > 0 And hidCrRecv = hidFinalCredit) Or (hidChRecv > 0 And hidChRecv = hidprikpay) Then
+                    If (hidCrRecv > 0 And hidCrRecv = hidFinalCredit) Or (hidChRecv > 0 And hidChRecv = hidFinalPtpay) Then
                         e.Row.CssClass = "Settled"
                     Else
                         e.Row.CssClass = "ParSettled"
