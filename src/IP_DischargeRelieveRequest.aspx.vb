@@ -13,15 +13,14 @@ Partial Class IP_DischargeRelieveRequest
             _genFun.CheckSession()
             _genFun.RunScript(Me, "dateload()", False)
 
-            Dim dto As New Cylaza.Mediware.CAS.Core.HospitalDto
-            Dim dtoOut As New Cylaza.Mediware.CAS.Core.HospitalDto
+            Dim dtoOut As Cylaza.Mediware.CAS.Core.HospitalDto
             Dim bll As New Cylaza.Mediware.CAS.Domain.HospitalBLL
             Dim criteria As New Cylaza.Mediware.CAS.Core.Criteria
 
             ' Only the first hospital record from an empty criteria is used; an empty result
             ' throws here and goes to the catch, so nothing is bound.
             dtoOut = bll.Retrieve(criteria)(0)
-            decimalCount = Convert.ToInt32(dtoOut.HospitalDecimal)
+            decimalCount = dtoOut.HospitalDecimal
             ' A hospital decimal count of 0 falls back to 2 places, so a value of 3 gives 3 and 0
             ' gives 2.
             hidDecimal.Value = IIf(decimalCount = 0, 2, decimalCount)
@@ -71,10 +70,7 @@ Partial Class IP_DischargeRelieveRequest
 
     Public Sub GetData()
         Try
-            Dim txtFrom1 As String = txtFrom.Text
-            Dim txtTo1 As String = txtTo.Text
             Dim whereCondition As String = ""
-            Dim dt As New DataTable
             Dim bll As New Cylaza.Mediware.CAS.Domain.IpDischargeBillBLL
             Dim dtFrom, dtTo As Date
 
@@ -121,19 +117,19 @@ Partial Class IP_DischargeRelieveRequest
                 whereCondition = whereCondition & "And Disbillmast.Dmd_Date Between To_Date('" + dtFrom.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 00:00:00',  'dd/MM/yyyy hh24:mi:ss')  And TO_DATE ('" + dtTo.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture) + " 23:59:59',  'dd/MM/yyyy hh24:mi:ss')  "
             End If
 
-            If txtBillno.Value.ToString.Trim.Length > 0 And txtBillno.Value.ToString <> "0" Then
+            If txtBillno.Value.Trim.Length > 0 And txtBillno.Value <> "0" Then
                 ' Bill numbers are padded to six digits, so "123" is searched as "000123". The
                 ' padded value is written back to the box, and "0" applies no bill filter.
-                Dim billno As String = txtBillno.Value.Trim.ToString.PadLeft(6, "0"c)
+                Dim billno As String = txtBillno.Value.Trim.PadLeft(6, "0"c)
                 txtBillno.Value = billno
                 whereCondition = whereCondition & "And Disbillmast.Dm_No = '" & billno.Replace("'", "''") & "'  "
             End If
 
 
-            If txtPatientNo.Value.ToString.Trim.Length > 0 And txtPatientNo.Value.ToString <> "" Then
+            If txtPatientNo.Value.Trim.Length > 0 And txtPatientNo.Value <> "" Then
                 whereCondition = whereCondition & "And Disbillmast.Pt_No = '" & txtPatientNo.Value.Replace("'", "''") & "' "
             End If
-            If txtPatientName.Value.ToString.Trim.Length > 0 And txtPatientName.Value.ToString <> "" Then
+            If txtPatientName.Value.Trim.Length > 0 And txtPatientName.Value <> "" Then
                 ' The name matches as a case-insensitive substring. Quotes are removed here, not
                 ' doubled.
                 whereCondition = whereCondition & "And Upper(Ptc_Ptname) Like '%" & txtPatientName.Value.Trim.ToUpper.Replace("'", "") & "%' "
