@@ -98,14 +98,14 @@ Public Class JobTests
     <Fact>
     Public Sub ErrorLog_TakesTheExceptionOfACatch()
         Dim hospital As String = NewHospital()
-        Dim before As Long = LogLength()
+        Dim before As Integer = LogLength()
         Execute("Alter Table Hospital Rename To Hospital_Off")
         Try
             _browser.SignIn(hospital)
         Finally
             Execute("Alter Table Hospital_Off Rename To Hospital")
         End Try
-        Dim entry As String = IO.File.ReadAllText(LogFile).Substring(CInt(before))
+        Dim entry As String = IO.File.ReadAllText(LogFile).Substring(before)
         Assert.Contains("Page_Load , Exception: ", entry)
         Assert.Contains("relation ""hospital"" does not exist", entry)
         Assert.Contains("PostgresException", entry)

@@ -95,12 +95,12 @@ Public Class RuleTests
         AddBill(hospital, "000192")
         _browser.SignIn(hospital)
         Dim rows As List(Of GridRow) = _browser.Rows()
-        Dim before As Long = LogLength()
+        Dim before As Integer = LogLength()
         ' The second request names a bill that is gone, so the first must not be kept either.
         Execute("Delete From Disbillmast Where Dm_No = '000192' And Mh_Code = @p0", hospital)
         _browser.PostBack("__EVENTTARGET", "btnSend", rows(0).CheckName, "on", rows(1).CheckName, "on")
         Assert.Contains("ShowError('Warning','Request send failed');", _browser.Html)
         Assert.Equal(0L, Scalar("Select Count(*) From Relieve_Request Where Mh_Code = @p0", hospital))
-        Assert.Contains("SendRelieveRequest , Exception: ", IO.File.ReadAllText(LogFile).Substring(CInt(before)))
+        Assert.Contains("SendRelieveRequest , Exception: ", IO.File.ReadAllText(LogFile).Substring(before))
     End Sub
 End Class

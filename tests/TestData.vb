@@ -50,7 +50,7 @@ Friend Module TestData
     End Function
 
     ' The log's length in characters, where the entries of a test start.
-    Public Function LogLength() As Long
+    Public Function LogLength() As Integer
         Return If(IO.File.Exists(LogFile), IO.File.ReadAllText(LogFile).Length, 0)
     End Function
 End Module
